@@ -24,6 +24,27 @@ Public Class DialogKonfTests
     End Sub
 
     <Fact>
+    Public Sub StartShowsTheDialogAndKeepsWhatWasAccepted()
+        OnUiThread(
+            Sub()
+                Save(0, "", "")
+                Program.Settings.Save()
+                Later(
+                    Sub()
+                        Dim dlg = Application.OpenForms.OfType(Of DialogKonf)().Single()
+                        dlg.CbbSerialPorts.SelectedItem = Port()
+                        Choose(dlg.GroupBox1, "4800")
+                        Choose(dlg.GroupBox3, NotPermanent)
+                        dlg.OK_Button.PerformClick()
+                    End Sub)
+                Program.Application.Run(New String() {})
+                Save(0, "", "")
+                Program.Settings.Reload()
+                AssertSaved(4800, "diskontinuierlich", Port())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ListsTheSerialPortsOncePerDialog()
         OnUiThread(
             Sub()
