@@ -23,20 +23,20 @@ Public Class DialogKonfTests
         Assert.Equal(comPort, Program.Settings.stg_ComPort)
     End Sub
 
+    Private Shared Sub ChooseAndPress(dlg As DialogKonf, rate As String, mode As String, accept As Boolean)
+        dlg.CbbSerialPorts.SelectedItem = Port()
+        Choose(dlg.GroupBox1, rate)
+        Choose(dlg.GroupBox3, mode)
+        If accept Then dlg.AcceptButton.PerformClick() Else dlg.CancelButton.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub StartShowsTheDialogAndKeepsWhatWasAccepted()
         OnUiThread(
             Sub()
                 Save(0, "", "")
                 Program.Settings.Save()
-                Later(
-                    Sub()
-                        Dim dlg = Application.OpenForms.OfType(Of DialogKonf)().Single()
-                        dlg.CbbSerialPorts.SelectedItem = Port()
-                        Choose(dlg.GroupBox1, "4800")
-                        Choose(dlg.GroupBox3, NotPermanent)
-                        dlg.OK_Button.PerformClick()
-                    End Sub)
+                Later(Sub() ChooseAndPress(Application.OpenForms.OfType(Of DialogKonf)().Single(), "4800", NotPermanent, True))
                 Program.Application.Run(New String() {})
                 Save(0, "", "")
                 Program.Settings.Reload()
@@ -85,13 +85,7 @@ Public Class DialogKonfTests
             Sub()
                 Save(1, "unset", "")
                 Using dlg As New DialogKonf()
-                    Later(
-                        Sub()
-                            dlg.CbbSerialPorts.SelectedItem = Port()
-                            Choose(dlg.GroupBox1, rateChosen)
-                            Choose(dlg.GroupBox3, modeChosen)
-                            dlg.AcceptButton.PerformClick()
-                        End Sub)
+                    Later(Sub() ChooseAndPress(dlg, rateChosen, modeChosen, True))
                     Assert.Equal(DialogResult.OK, dlg.ShowDialog())
                 End Using
                 AssertSaved(rate, mode, Port())
@@ -132,13 +126,7 @@ Public Class DialogKonfTests
             Sub()
                 Save(4800, "kontinuierlich", "")
                 Using dlg As New DialogKonf()
-                    Later(
-                        Sub()
-                            dlg.CbbSerialPorts.SelectedItem = Port()
-                            Choose(dlg.GroupBox1, "2400")
-                            Choose(dlg.GroupBox3, NotPermanent)
-                            dlg.CancelButton.PerformClick()
-                        End Sub)
+                    Later(Sub() ChooseAndPress(dlg, "2400", NotPermanent, False))
                     Assert.Equal(DialogResult.Cancel, dlg.ShowDialog())
                 End Using
                 AssertSaved(4800, "kontinuierlich", "")
