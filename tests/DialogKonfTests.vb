@@ -11,7 +11,7 @@ Public Class DialogKonfTests
         Return Program.Computer.Ports.SerialPortNames(0)
     End Function
 
-    Private Shared Sub Save(rate As Integer, mode As String, comPort As String)
+    Private Shared Sub Preset(rate As Integer, mode As String, comPort As String)
         Program.Settings.stg_BaudRate = rate
         Program.Settings.stg_kommunikation = mode
         Program.Settings.stg_ComPort = comPort
@@ -34,11 +34,11 @@ Public Class DialogKonfTests
     Public Sub StartShowsTheDialogAndKeepsWhatWasAccepted()
         OnUiThread(
             Sub()
-                Save(0, "", "")
+                Preset(0, "", "")
                 Program.Settings.Save()
                 Later(Sub() ChooseAndPress(Application.OpenForms.OfType(Of DialogKonf)().Single(), "4800", NotPermanent, True))
                 Program.Application.Run(New String() {})
-                Save(0, "", "")
+                Preset(0, "", "")
                 Program.Settings.Reload()
                 AssertSaved(4800, "diskontinuierlich", Port())
             End Sub)
@@ -65,7 +65,7 @@ Public Class DialogKonfTests
     Public Sub ShowsTheSavedSettings(rate As Integer, mode As String, portPresent As Boolean, rateShown As String, modeShown As String)
         OnUiThread(
             Sub()
-                Save(rate, mode, If(portPresent, Port(), "/dev/gone"))
+                Preset(rate, mode, If(portPresent, Port(), "/dev/gone"))
                 Using dlg As New DialogKonf()
                     Later(Sub() dlg.CancelButton.PerformClick())
                     dlg.ShowDialog()
@@ -83,7 +83,7 @@ Public Class DialogKonfTests
     Public Sub AcceptStoresTheChosenSettings(rateChosen As String, modeChosen As String, rate As Integer, mode As String)
         OnUiThread(
             Sub()
-                Save(1, "unset", "")
+                Preset(1, "unset", "")
                 Using dlg As New DialogKonf()
                     Later(Sub() ChooseAndPress(dlg, rateChosen, modeChosen, True))
                     Assert.Equal(DialogResult.OK, dlg.ShowDialog())
@@ -96,7 +96,7 @@ Public Class DialogKonfTests
     Public Sub AcceptWithoutPortWarnsAndStaysOpen()
         OnUiThread(
             Sub()
-                Save(1, "unset", "")
+                Preset(1, "unset", "")
                 Dim warning As String = Nothing
                 Dim openAfterAccept = False
                 Using dlg As New DialogKonf()
@@ -124,7 +124,7 @@ Public Class DialogKonfTests
     Public Sub CancelStoresNothing()
         OnUiThread(
             Sub()
-                Save(4800, "kontinuierlich", "")
+                Preset(4800, "kontinuierlich", "")
                 Using dlg As New DialogKonf()
                     Later(Sub() ChooseAndPress(dlg, "2400", NotPermanent, False))
                     Assert.Equal(DialogResult.Cancel, dlg.ShowDialog())
